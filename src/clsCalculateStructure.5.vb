@@ -3,12 +3,10 @@ Partial Public Class clsCalculateStructure
     Partial Public Structure jsRecord
         '수납 미
         ''' <summary>
-        ''' dRc must not be Nothing, because the first column lookup reads dRc.Table. Every field is
-        ''' set below, so resetting Me only supplies starting defaults. A field added later that is
-        ''' not read from the row keeps its default.
+        ''' dRc must not be Nothing, because the first column lookup reads dRc.Table. A field added
+        ''' later that is not read from the row keeps its default.
         ''' </summary>
         Public Sub New(dRc As DataRow)
-            Me = New jsRecord()
             ' A missing column yields Nothing instead of throwing, so a row from a narrower query
             ' still loads. Absent text columns become "" and absent numeric columns become 0.
             Dim f As Func(Of String, Object) = Function(colNm)
