@@ -185,7 +185,7 @@ Partial Public Class clsCalculateStructure
             hKumak2 = 0
             hKumak3 = 0
             ackGubun = ""
-            drgJaeryoAdd = False
+            dgrJaeryoAdd = False
             psyKumak1 = 0
             psyKumak2 = 0
             psyChongKumak = 0

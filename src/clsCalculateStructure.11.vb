@@ -1024,7 +1024,7 @@ Partial Public Class clsCalculateStructure
             Key = "" : Dup = 0 : Gyobu = "" : ysCode = "" : Ilsu = 0 : Jojehaesu = 0
             yCode = "" : Yewe = "" : Myung = "" : Yakgu = ""
             hToyak = 0 : Haesu = 0 : Chongto = 0
-            Jt019Code = "" : Jt007Code = "" : JT007Auto = False : Jt007Code = ""
+            Jt019Code = "" : Jt007Code = "" : JT007Auto = False : Jt017Code = ""
             hCode = "" : mCode = "" : Gu = "" : bonGubun = "" : seCode = ""
         End Sub
     End Structure

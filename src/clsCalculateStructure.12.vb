@@ -642,6 +642,16 @@ Partial Public Class clsCalculateStructure
 
         End Sub
         Sub Initialize()
+            Saup = "" : Weibgu = "" : Chart = "" : Yuhyung = "" : Jinchal = "" : Ymd = "" : Dup = 0
+            Chojae = "" : Gubun = "" : Code = "" : Myung = "" : Ilto = "" : Haesu = "" : Chongto = ""
+            Yongbup = "" : Gupyeo = "" : Yewe = "" : Gyobu = "" : Username = "" : Chamgo = ""
+            hCode = "" : mCode = "" : Seq = 0 : mcSeq = 0
+            Etc1 = "" : Etc2 = "" : Etc3 = "" : Etc4 = "" : Etc5 = ""
+            Basis = "" : seCode = "" : Chim = "" : Hyul1 = "" : Hyul2 = "" : Hyul3 = "" : CellGubun = ""
+            SkTabSelected = False
+            chojaeName = "" : weibName = "" : yuhyungName = "" : junyongMyung = "" : Tag = ""
+            image = Nothing
+            ObjectData = Nothing
         End Sub
 
     End Structure

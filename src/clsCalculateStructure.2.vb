@@ -401,7 +401,7 @@ Partial Public Class clsCalculateStructure
             Restrict = "0"
             docJinchal = ""
             docKind = ""
-            docJinchal = ""
+            docMeonheo = ""
             Pulv = ""
             pState = ""
             bedReason = ""
