@@ -1,5 +1,3 @@
-Imports sydaTia
-
 Public Class InitializeTests
     <Fact>
     Public Sub RegistrationResetsDocMeonheo()

@@ -1,5 +1,3 @@
-Imports sydaTia
-
 Public Class JsRecordTests
     <Fact>
     Public Sub NewReadsPresentColumnsAndDefaultsMissingOnes()
