@@ -127,6 +127,7 @@ Partial Public Class clsCalculateStructure
             admSpecialCode = ""
             pregYn = "0"
             pregRest = 0
+            pregDayKumak = 0
             bonPercent = 0
             ctPercent = 0
             gasanYul = 0
@@ -137,7 +138,10 @@ Partial Public Class clsCalculateStructure
             Gonghyu = ""
             Night = ""
             yType = ""
+            jinHaesu = 0
             jinKumak = 0
+            disJinHaesu = 0
+            disJinKumak = 0
             yeweYakKumak = 0
             npInjKumak = 0
             npInjBon = 0
@@ -518,6 +522,7 @@ Partial Public Class clsCalculateStructure
             suJungji = ""
             mediIlsu = 0
             jinryoIlsu = 0
+            toyakIlsu = 0
             Jinchal = ""
             Firstymd = ""
             '210414추가

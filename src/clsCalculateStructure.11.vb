@@ -619,6 +619,7 @@ Partial Public Class clsCalculateStructure
             Etc15 = ""
             dhCode = ""
             dmCode = ""
+            DrgPercent = 0
             Seq = 0
         End Sub
     End Structure
@@ -966,6 +967,8 @@ Partial Public Class clsCalculateStructure
             Ibymd = ""
             Startymd = ""
             Endymd = ""
+            Symd = ""
+            Eymd = ""
             ' simsaEnd, checkEnd and Jabo start as "0", not empty like the other strings set here.
             simsaEnd = "0"
             checkEnd = "0"

@@ -302,6 +302,7 @@ Partial Public Class clsCalculateStructure
             Sw25 = ""
             Sw26 = ""
             Sw27 = ""
+            Sw29 = ""
             Sw28 = ""
             Sw30 = ""
             Sw31 = ""
@@ -319,6 +320,8 @@ Partial Public Class clsCalculateStructure
             Sw46 = ""
             Sw47 = ""
             Sw51 = ""
+            Sw52 = ""
+            Sw53 = ""
             vCode = ""
             opTestWork = ""
             chronicTestWork = ""
@@ -350,6 +353,7 @@ Partial Public Class clsCalculateStructure
             highRiskPregnant = ""
             itVCode = ""
             choronaSupport = ""
+            msg4SpecialCode = ""
             isMT014 = False
             ' The default is "0", not "", the same as drgExceptionIndex.
             resClinic = "0"
@@ -508,6 +512,7 @@ Partial Public Class clsCalculateStructure
             Chart = ""
             Yuhyung = ""
             Ymd = ""
+            kcTime = ""
             ' The upper bound 10 gives 11 slots. Only 1..10 are filled with "", and Kc(0) stays
             ' Nothing.
             ReDim Kc(10)

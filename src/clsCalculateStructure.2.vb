@@ -66,6 +66,7 @@ Partial Public Class clsCalculateStructure
             ' reset record.
             Pregnant = "0"
             HpNo = ""
+            MediHomeNoSend = ""
             Etc20 = ""
             Etc21 = ""
             Etc22 = ""

@@ -355,6 +355,7 @@ Partial Public Class clsCalculateStructure
             Jinchal = ""
             DayCode = ""
             ServiceDate = ""
+            EntryDate = ""
             Chojae = ""
             Yewe = ""
             Time = ""
@@ -365,6 +366,7 @@ Partial Public Class clsCalculateStructure
             Chong = 0
             BaseAmount = 0
             Chung = 0
+            BenefitTotal = 0
             Bigub = 0
             ExchangeDays = 0
             Chongto = 0
@@ -487,6 +489,13 @@ Partial Public Class clsCalculateStructure
             docMeonheo = ""
             sKwamok = ""
             exCode = ""
+            ToJinchal = ""
+            jdTime = ""
+            jdRequest = ""
+            jdConsult = ""
+            FromJinchal = ""
+            Status = ""
+            Consult = ""
             trustJinryo = "0"
 
             jojeNotCalculate = ""

@@ -306,9 +306,6 @@ Partial Public Class clsCalculateStructure
         Public OrderListStr As String
         Public ActingTime As String
 
-        ''' <summary>
-        ''' Initialize never touches _User10, so User10 keeps its value across a reset.
-        ''' </summary>
         Public Property User10() As String
             Get
                 Return (_User10)
@@ -423,8 +420,6 @@ Partial Public Class clsCalculateStructure
         ''' This sets defaults that differ from a bare New jyRecord. Several flags become "0" rather
         ''' than Nothing, drgPer becomes 1, and Sanjung, cgR and cdR are given fresh values. A
         ''' record made with New and not initialized will therefore fail comparisons against "0".
-        ''' pYsCode, spMyung, Kind, obj, inputNs and User10 are not reset and keep their earlier
-        ''' values.
         ''' </summary>
         Public Sub Initialize()
             Auto = 0
@@ -436,6 +431,7 @@ Partial Public Class clsCalculateStructure
             Yuhyung = ""
             Jinchal = ""
             oJinchal = ""
+            pYsCode = ""
             Dd = ""
             Ymd = ""
             Dup = 0
@@ -495,6 +491,7 @@ Partial Public Class clsCalculateStructure
             Bohoon = ""
             NotJumsu = ""
             spCode = ""
+            spMyung = ""
             Giwang = ""
             dpGubun = ""
             dpCode = ""
@@ -677,6 +674,7 @@ Partial Public Class clsCalculateStructure
             Hyul1 = ""
             Hyul2 = ""
             Hyul3 = ""
+            Dual = ""
             maxIlto = 0
             ChildIlto1 = 0
             ChildIlto2 = 0
@@ -780,6 +778,8 @@ Partial Public Class clsCalculateStructure
             NotPulv = "0"
             oNotPulv = "0"
             pNotPulv = "0"
+            Kind = ""
+            _User10 = ""
             exCheck = "0"
             autoSuga = False
             bedIndex = "0"
@@ -799,6 +799,7 @@ Partial Public Class clsCalculateStructure
             ActingTime = Nothing
             pActingTime = Nothing
             ListolR = Nothing
+            obj = Nothing
             ' Each call assigns a new value, so a copy of this record taken before Initialize
             ' keeps its own cdR.
             cdR = New hCheopDataRecord
@@ -835,6 +836,7 @@ Partial Public Class clsCalculateStructure
             bonPercent = 0
             originIlto = 0
             restIlto = 0
+            inputNs = False
             ' Etc28 is the field behind ReIn, so clearing it here also leaves ReIn as "".
             Etc28 = ""
             외래산정특례협진구분 = ""

@@ -575,6 +575,7 @@ Partial Public Class clsCalculateStructure
             suJungji = ""
             mediIlsu = 0
             jinryoIlsu = 0
+            toyakIlsu = 0
             Jinchal = ""
             Firstymd = ""
             CalcList.Initialize()

@@ -337,6 +337,7 @@ Partial Public Class clsCalculateStructure
             suJungji = ""
             mediIlsu = 0
             jinryoIlsu = 0
+            toyakIlsu = 0
             Jinchal = ""
             Firstymd = ""
             rvslS.Initialize()
@@ -543,6 +544,7 @@ Partial Public Class clsCalculateStructure
             addWg = 0
             minIlto = 0
             addIlto = 0
+            maxSoato = 0
             weChk = ""
             addPct = 0
             minusPct = 0
@@ -552,6 +554,7 @@ Partial Public Class clsCalculateStructure
             ageDanwi = ""
             Sungbun = ""
             spCode = ""
+            spMyung = ""
             notLDRG = ""
             Bigup = ""
             Bohoon = ""
@@ -614,6 +617,7 @@ Partial Public Class clsCalculateStructure
             Etc13 = ""
             Etc14 = ""
             Etc15 = ""
+            Pojang = ""
             ' satChk through onlyMedicalJumsu start as "0", while the other string fields start as
             ' "". On a fresh record a test for "0" and a test for "" give different answers
             ' depending on the field.

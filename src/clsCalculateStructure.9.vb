@@ -407,6 +407,7 @@ Partial Public Class clsCalculateStructure
             LTCDRG = "" 'LTC 本당DRG
             NotJumsu = "" '수술불인정에 부학ｴ되는 처치 및 珤술ID
             notWDRG = ""
+            Bohoon = ""
             ohCode = "" '1차수술학부식종류
             omCode = "" '1차수술속학ｼ上별기”ﾈ호
             dpresYn = "" 'DUR병용식法식 학｡제여부

@@ -763,7 +763,9 @@ Partial Public Class clsCalculateStructure
         ''' This resets the listed strings to empty.
         ''' </summary>
         Public Sub Initialize()
+            Me.Saup = ""
             Me.Chart = ""
+            Me.snAuto = ""
             Me.DeptCd = ""
             Me.DoctorCode = ""
             Me.ResultCode = ""
@@ -1114,6 +1116,7 @@ Partial Public Class clsCalculateStructure
             Me.cashR.Initialize()
             Me.cardR.Initialize()
             Me.misuR.Initialize()
+            Me.MediSunapR.Initialize()
             ' Setting the array to Nothing first works the same way as for DetailRecords. The
             ' result is one default skRecord at index 0, with none of the previous entries kept.
             Me.SpecialtyRecords = Nothing
@@ -1360,6 +1363,7 @@ Partial Public Class clsCalculateStructure
             Me.bohunNO = "" '''''추가 - 20130920
             Me.jangBunryu = "" '''''추가 - 20131021
             Me.juso = "" '''''추가 - 20150320
+            Me.bhEtc1 = ""
             Me.jaboKiho = ""
             Me.patientIndex = "" '''''추가 - 20200318
         End Sub

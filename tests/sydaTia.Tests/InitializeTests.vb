@@ -5,7 +5,10 @@ Public Class InitializeTests
                        "skRecord MediSunapRecord snRecord")
         Dim sn As New clsCalculateStructure.snRecord
         sn.Str.totalR.Bon = 5
+        sn.MediSunapR.PayID = "P1"
         sn.Initialize()
+        Assert.Equal("", sn.MediSunapR.PayID)
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.MediSunapRecord, "Saup snAuto"))
         Assert.Equal(0.0, sn.Str.totalR.Bon)
         Assert.Equal(6, sn.Str.gKumak.Length)
         Assert.Equal(6, sn.Str.bKumak.Length)
@@ -26,6 +29,8 @@ Public Class InitializeTests
         Assert.Equal("", itt.docKind)
         Assert.Equal("", itt.docMeonheo)
         Assert.Equal("0", itt.Duty)
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.wjtRecord, "bhEtc1"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.wjRecord, "MediHomeNoSend"))
     End Sub
 
     <Fact>
@@ -40,6 +45,11 @@ Public Class InitializeTests
         Assert.Equal(1.0, jy.drgPer)
         Assert.Equal("0", jy.notWDrg)
         Assert.Equal("", jy.ReIn)
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.jyRecord, "pYsCode spMyung Kind _User10 obj inputNs Dual"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.jrRecord,
+                                          "BenefitTotal ToJinchal jdTime jdRequest jdConsult FromJinchal Status Consult"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.ayRecord, "Sw29 Sw52 Sw53 msg4SpecialCode"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.kcRecord, "kcTime"))
         Dim ay As New clsCalculateStructure.ayRecord
         ay.Initialize()
         Assert.Equal(32, ay.Naewonil.Length)
@@ -77,6 +87,10 @@ Public Class InitializeTests
         pc.Initialize()
         Assert.Equal("", pc.Jt007Code)
         Assert.Equal("", pc.Jt017Code)
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.simsaCalculateStructure, "toyakIlsu"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.rvCalculateStructure, "toyakIlsu"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.gnRecord, "DrgPercent"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.checkSubjectListRecord, "Symd Eymd"))
         Dim rv As New clsCalculateStructure.rvCalculateStructure
         rv.Initialize()
         Assert.Equal(1, rv.rvdS.Length)
@@ -107,6 +121,10 @@ Public Class InitializeTests
         Assert.False(tot.drgJaeryoAdd)
         Assert.False(tot.dgrJaeryoAdd)
         Assert.Equal("0", tot.bonGubun)
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.totalRecord, "pregDayKumak jinHaesu disJinHaesu disJinKumak"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.accountCalculateRecord, "toyakIlsu"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.wysRecord, "maxSoato Pojang"))
+        Assert.Equal("", KeptByInitialize(New clsCalculateStructure.treatmentRecord, "Bohoon"))
         Dim cd As New clsCalculateStructure.calculateDateRecord
         cd.Initialize()
         Assert.Equal(21, cd.hkR.GetLength(0))

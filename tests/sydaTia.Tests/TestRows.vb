@@ -28,4 +28,30 @@ Friend Module TestRows
             t.GetMethod("Initialize").Invoke(Activator.CreateInstance(t), Nothing)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Sets each named field of the record to a stale value, calls Initialize and returns the
+    ''' names of the fields that still hold it ("" when Initialize cleared them all). The record is
+    ''' taken as ValueType, not Object, so VB hands on the boxed record itself and not a copy.
+    ''' </summary>
+    Function KeptByInitialize(record As ValueType, names As String) As String
+        Dim kept As New List(Of String)
+        Dim fields = names.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(
+            Function(n) record.GetType().GetField(n, Reflection.BindingFlags.Instance Or
+                                                     Reflection.BindingFlags.Public Or
+                                                     Reflection.BindingFlags.NonPublic)).ToList()
+        Dim stale As New Dictionary(Of String, Object)
+        For Each f In fields
+            Dim v As Object = If(f.FieldType Is GetType(String), "stale",
+                              If(f.FieldType Is GetType(Boolean), CObj(True),
+                              If(f.FieldType Is GetType(Object), New Object, Convert.ChangeType(7, f.FieldType))))
+            f.SetValue(record, v)
+            stale(f.Name) = v
+        Next
+        record.GetType().GetMethod("Initialize").Invoke(record, Nothing)
+        For Each f In fields
+            If Equals(f.GetValue(record), stale(f.Name)) Then kept.Add(f.Name)
+        Next
+        Return String.Join(" ", kept)
+    End Function
 End Module
