@@ -109,9 +109,9 @@ Partial Public Class clsCalculateStructure
             ' throw.
             encType = "" : gajungIndex = "0"
             drgKumak = 0 : dchongKumak = 0
-            ' ExtraField16 to ExtraField20 start as the text "0" from CStr(0). ExtraField1 to
-            ' ExtraField15 and ExtraField21 to ExtraField30 start as "".
-            ExtraField16 = CStr(0) : ExtraField17 = CStr(0) : ExtraField18 = CStr(0) : ExtraField19 = CStr(0) : ExtraField20 = CStr(0)
+            ' ExtraField16 to ExtraField20 start as the text "0". ExtraField1 to ExtraField15 and
+            ' ExtraField21 to ExtraField30 start as "".
+            ExtraField16 = "0" : ExtraField17 = "0" : ExtraField18 = "0" : ExtraField19 = "0" : ExtraField20 = "0"
             itVcode = ""
             ChungguNO = ""     '청구번호
             Ym = ""            '해당년월

@@ -409,9 +409,8 @@ Partial Public Class clsCalculateStructure
             ReDim pcR(0)                                    ' Prescription Info.
             ReDim ylR(0)                                    ' Ys Info.
             totR.Initialize()                               ' Total Info.
-            ' The CStr and CType round trip still yields bounds of 20 and 10. The elements are
-            ' default hKumakRecord values that have not been through Initialize.
-            ReDim hkR(CType(CStr(20), Short), CType(CStr(10), Short)) ' 20, 10, 금액정보
+            ' The elements are default hKumakRecord values that have not been through Initialize.
+            ReDim hkR(20, 10) ' 20, 10, 금액정보
             Hanbang = False
             gasanPer = 0
         End Sub
