@@ -63,8 +63,7 @@ Partial Public Class clsCalculateStructure
             ' validated.
             Dim getData = Function(colNm)
                               If dRc.Table.Columns.Contains(colNm) Then
-                                  Dim data = dRc(colNm)
-                                  Return data
+                                  Return dRc(colNm)
                               Else
                                   Return Nothing
                               End If

@@ -9,51 +9,51 @@ Partial Public Class clsCalculateStructure
         Public Sub New(dRc As DataRow)
             ' A missing column yields Nothing instead of throwing, so a row from a narrower query
             ' still loads. Absent text columns become "" and absent numeric columns become 0.
-            Dim f As Func(Of String, Object) = Function(colNm)
-                                                   If Not dRc.Table.Columns.Contains(colNm) Then Return Nothing
-                                                   Return dRc(colNm)
-                                               End Function
+            Dim getData As Func(Of String, Object) = Function(colNm)
+                                                         If Not dRc.Table.Columns.Contains(colNm) Then Return Nothing
+                                                         Return dRc(colNm)
+                                                     End Function
 
             ' This value is converted straight to Double without the & "" guard. A missing column
             ' gives 0, but a present column must hold a number and not DBNull for the conversion
             ' to succeed.
-            jrAuto = f("js_jrauto")
+            jrAuto = getData("js_jrauto")
             ' Appending "" turns both Nothing and DBNull into an empty string before Trim, so no
             ' text field stays Nothing. Trim removes spaces only.
-            Saup = Trim(f("js_saup") & "")
+            Saup = Trim(getData("js_saup") & "")
             ' Property names do not match column names here. ExternalGroup reads js_weibgu,
             ' ClaimType reads js_yuhyung, DayCode reads js_dd, ServiceDate reads js_ymd,
             ' DuplicateCount reads js_dup, and ExtraFieldN reads js_etcN.
-            ExternalGroup = Trim(f("js_weibgu") & "")
-            Chart = Trim(f("js_chart") & "")
-            ClaimType = Trim(f("js_yuhyung") & "")
-            Jinchal = Trim(f("js_jinchal") & "")
-            DayCode = Trim(f("js_dd") & "")
-            ServiceDate = Trim(f("js_ymd") & "")
+            ExternalGroup = Trim(getData("js_weibgu") & "")
+            Chart = Trim(getData("js_chart") & "")
+            ClaimType = Trim(getData("js_yuhyung") & "")
+            Jinchal = Trim(getData("js_jinchal") & "")
+            DayCode = Trim(getData("js_dd") & "")
+            ServiceDate = Trim(getData("js_ymd") & "")
             ' Like jrAuto, this has no empty-string guard. An absent column gives 0, a present
             ' value must be numeric, and a fractional value is rounded when converted to Integer.
-            DuplicateCount = f("js_dup")
-            skCode = Trim(f("js_skcode") & "")
-            Kwamok = Trim(f("js_kwamok") & "")
-            Symd = Trim(f("js_symd") & "")
-            Sanghae = Trim(f("js_sanghae") & "")
-            SpecialCode = Trim(f("js_specialcode") & "")
-            Result = Trim(f("js_result") & "")
-            Username = Trim(f("js_username") & "")
-            Part = Trim(f("js_part") & "")
-            ExtraField1 = Trim(f("js_etc1") & "")
-            ExtraField2 = Trim(f("js_etc2") & "")
-            ExtraField3 = Trim(f("js_etc3") & "")
-            docKind = Trim(f("js_dockind") & "")
-            docMeonheo = Trim(f("js_docmeonheo") & "")
-            ExtraField4 = Trim(f("js_etc4") & "")
-            ExtraField5 = Trim(f("js_etc5") & "")
-            inDate = Trim(f("js_indate") & "")
-            ExtraField6 = Trim(f("js_etc6") & "")
-            ExtraField7 = Trim(f("js_etc7") & "")
-            ExtraField8 = Trim(f("js_etc8") & "")
-            ExtraField9 = Trim(f("js_etc9") & "")
-            ExtraField10 = Trim(f("js_etc10") & "")
+            DuplicateCount = getData("js_dup")
+            skCode = Trim(getData("js_skcode") & "")
+            Kwamok = Trim(getData("js_kwamok") & "")
+            Symd = Trim(getData("js_symd") & "")
+            Sanghae = Trim(getData("js_sanghae") & "")
+            SpecialCode = Trim(getData("js_specialcode") & "")
+            Result = Trim(getData("js_result") & "")
+            Username = Trim(getData("js_username") & "")
+            Part = Trim(getData("js_part") & "")
+            ExtraField1 = Trim(getData("js_etc1") & "")
+            ExtraField2 = Trim(getData("js_etc2") & "")
+            ExtraField3 = Trim(getData("js_etc3") & "")
+            docKind = Trim(getData("js_dockind") & "")
+            docMeonheo = Trim(getData("js_docmeonheo") & "")
+            ExtraField4 = Trim(getData("js_etc4") & "")
+            ExtraField5 = Trim(getData("js_etc5") & "")
+            inDate = Trim(getData("js_indate") & "")
+            ExtraField6 = Trim(getData("js_etc6") & "")
+            ExtraField7 = Trim(getData("js_etc7") & "")
+            ExtraField8 = Trim(getData("js_etc8") & "")
+            ExtraField9 = Trim(getData("js_etc9") & "")
+            ExtraField10 = Trim(getData("js_etc10") & "")
 
         End Sub
     End Structure
@@ -308,7 +308,7 @@ Partial Public Class clsCalculateStructure
 
         Public Property User10() As String
             Get
-                Return (_User10)
+                Return _User10
             End Get
             Set(ByVal value As String)
                 _User10 = value
